@@ -26,6 +26,7 @@ Public Class Form1
         Next
 
         '繪製座標軸
+        pen1.Dispose()
         pen1 = New Pen(Color.Green, 2.0)
         pen2 = New Pen(Color.Yellow, 2.0)
         gr.DrawLine(pen1, xx, 0, xx, high)
@@ -48,8 +49,12 @@ Public Class Form1
             x2 = x2 + xx
             gr.DrawLine(pen2, x1, y1, x2, y2)
         Next
+        Dim oldImage As Image = PictureBox1.Image
         PictureBox1.Image = bmp
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         gr.Dispose()
+        pen1.Dispose()
+        pen2.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
