@@ -39,12 +39,12 @@ Public Class Form1
         For j = 0 To wide
             x1 = j - xx
             x2 = x1 + 1
-            Dim pi1 As Single = x1 * k1
-            Dim pi2 As Single = x2 * k1
+            Dim rad1 As Single = x1 * k1
+            Dim rad2 As Single = x2 * k1
             ' Screen y grows downward, so the value is subtracted from the axis row. For example,
             ' x=90 gives 200-90=110. Values beyond ±yy fall off the canvas.
-            y1 = yy - x1 * Math.Sin(pi1)
-            y2 = yy - x2 * Math.Sin(pi2)
+            y1 = yy - x1 * Math.Sin(rad1)
+            y2 = yy - x2 * Math.Sin(rad2)
             x1 = x1 + xx
             x2 = x2 + xx
             gr.DrawLine(pen2, x1, y1, x2, y2)
