@@ -2,7 +2,7 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim bmp As New Bitmap(PictureBox1.Width, PictureBox1.Height)
         Dim gr As Graphics = Graphics.FromImage(bmp)
-        Dim pen1 As Pen, pen2 As Pen, k1 As Single
+        Dim pen1 As Pen, pen2 As Pen, radPerDeg As Single
         Dim x1 As Single, y1 As Single, x2 As Single, y2 As Single, j As Single
         Dim wide As Single = PictureBox1.Width
         Dim high As Single = PictureBox1.Height
@@ -32,14 +32,14 @@ Public Class Form1
         gr.DrawLine(pen1, xx, 0, xx, high)
         gr.DrawLine(pen1, 0, yy, wide, yy)
 
-        k1 = Math.PI / 180
+        radPerDeg = Math.PI / 180
         ' x runs from -xx to xx degrees at one pixel per degree, so a width of 636 gives -318 to
         ' 318.
         For j = 0 To wide
             x1 = j - xx
             x2 = x1 + 1
-            Dim rad1 As Single = x1 * k1
-            Dim rad2 As Single = x2 * k1
+            Dim rad1 As Single = x1 * radPerDeg
+            Dim rad2 As Single = x2 * radPerDeg
             ' Screen y grows downward, so the value is subtracted from the axis row. For example,
             ' x=90 gives 200-90=110. Values beyond ±yy fall off the canvas.
             y1 = yy - x1 * Math.Sin(rad1)
